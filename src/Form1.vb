@@ -302,8 +302,7 @@ Public Class Form1
                 ' Session start. TickEvFBorMX and DataSaveToMySetting both measure from this
                 ' moment.
                 KidouDate = Now
-                ' "hh" is the 12-hour clock with no AM/PM marker, so 15:04:05 shows as 03:04:05.
-                Label1.Text = "今回の起動時刻は" & KidouDate.ToString("hh:mm:ss") & "です。"
+                Label1.Text = "今回の起動時刻は" & KidouDate.ToString("HH:mm:ss") & "です。"
 
                 Dim KK As New TimeSpan
                 KK = Now() - KidouDate
@@ -368,7 +367,7 @@ Public Class Form1
                 Kaisuu_Mixi = My.Settings.KidouKaisuuMixi + 1
 
                 KidouDate_Mixi = Now
-                Label1.Text = "今回の起動時刻は" & KidouDate_Mixi.ToString("hh:mm:ss") & "です。"
+                Label1.Text = "今回の起動時刻は" & KidouDate_Mixi.ToString("HH:mm:ss") & "です。"
 
                 Dim KK_Mixi As New TimeSpan
                 KK_Mixi = Now() - KidouDate_Mixi
