@@ -34,8 +34,10 @@ Public MustInherit Class FormTest
         Return New MouseEventArgs(button, clicks, 5, 5, 0)
     End Function
 
-    ''' <summary>Answers the modal colour dialog with the given result once it is shown.</summary>
-    Protected Sub AnswerColorDialog(ByVal result As DialogResult)
+    ''' <summary>
+    ''' Right-clicks the target and answers the modal colour dialog with the colour and the result.
+    ''' </summary>
+    Protected Sub ChooseColour(ByVal target As Control, ByVal colour As Color, ByVal result As DialogResult)
         Dim answer As New Timer With {.Interval = 100}
         AddHandler answer.Tick, Sub()
                                     For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
@@ -46,6 +48,8 @@ Public MustInherit Class FormTest
                                     Next
                                 End Sub
         answer.Start()
+        Form.ColorDialog1.Color = colour
+        Raise(target, "OnClick", Mouse(MouseButtons.Right))
     End Sub
 
     Protected Function Log(ByVal name As String) As String()

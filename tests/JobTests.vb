@@ -77,9 +77,7 @@ Public Class JobTests
     <Fact()> _
     Public Sub RightClickSetsTheColourOfTheSiteOnScreen()
         Start()
-        Form.ColorDialog1.Color = Color.SeaGreen
-        AnswerColorDialog(DialogResult.OK)
-        Raise(Form, "OnClick", Mouse(MouseButtons.Right))
+        ChooseColour(Form, Color.SeaGreen, DialogResult.OK)
 
         Assert.Equal(Color.SeaGreen, Form.BackColor)
         My.Settings.Reload()

@@ -38,15 +38,11 @@ Public Class RuleTests
     <Fact()> _
     Public Sub EachSiteKeepsItsOwnColourAndCountersAcrossASwitch()
         Start()
-        Form.ColorDialog1.Color = Color.SeaGreen
-        AnswerColorDialog(DialogResult.OK)
-        Raise(Form, "OnClick", Mouse(MouseButtons.Right))
+        ChooseColour(Form.PictureBox1, Color.SeaGreen, DialogResult.OK)
         Raise(Form, "OnDoubleClick", EventArgs.Empty)
         Assert.Equal(Color.RoyalBlue, Form.BackColor)
 
-        Form.ColorDialog1.Color = Color.Maroon
-        AnswerColorDialog(DialogResult.OK)
-        Raise(Form.PictureBox1, "OnClick", Mouse(MouseButtons.Right))
+        ChooseColour(Form, Color.Maroon, DialogResult.OK)
         Assert.Equal(Color.Maroon, Form.BackColor)
         Raise(Form.PictureBox4, "OnMouseHover", EventArgs.Empty)
         Assert.Equal(Color.Pink, Form.PictureBox4.BackColor)
@@ -62,9 +58,7 @@ Public Class RuleTests
     <Fact()> _
     Public Sub CancelInTheColourDialogChangesNothing()
         Start()
-        Form.ColorDialog1.Color = Color.SeaGreen
-        AnswerColorDialog(DialogResult.Cancel)
-        Raise(Form.PictureBox1, "OnClick", Mouse(MouseButtons.Right))
+        ChooseColour(Form.PictureBox1, Color.SeaGreen, DialogResult.Cancel)
 
         Assert.Equal(Color.DarkOrange, Form.BackColor)
         My.Settings.Reload()
