@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Reflection
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -18,12 +15,11 @@ Public MustInherit Class FormTest
         Clean()
     End Sub
 
-    Protected Function Start() As Form1
+    Protected Sub Start()
         Form = New Form1
         Form.Show()
         Application.DoEvents()
-        Return Form
-    End Function
+    End Sub
 
     ''' <summary>Calls the control's protected On... method, as the window system does.</summary>
     Protected Shared Sub Raise(ByVal target As Object, ByVal onMethod As String, ByVal e As EventArgs)

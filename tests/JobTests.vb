@@ -1,6 +1,3 @@
-Imports System.IO
-Imports System.Runtime.InteropServices
-
 ''' <summary>One test for each job the program offers, through Form1 as the program shows it.</summary>
 Public Class JobTests
     Inherits FormTest

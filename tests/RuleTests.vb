@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>The rules the jobs rest on, where a fault would hide.</summary>
 Public Class RuleTests
     Inherits FormTest

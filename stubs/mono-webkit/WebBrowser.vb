@@ -3,11 +3,6 @@
 ' LoadStarted and LoadCommited; it fetches and draws nothing.
 ' Visual Basic cannot declare IWebBrowser's CreateNewWindow event, whose delegate returns a value,
 ' so the class that Mono creates by name hands out a proxy that answers IWebBrowser and INavigation.
-Imports System.Reflection
-Imports System.Runtime.Remoting
-Imports System.Runtime.Remoting.Messaging
-Imports System.Runtime.Remoting.Proxies
-Imports Mono.WebBrowser
 
 Namespace Mono.WebKit
 
