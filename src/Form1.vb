@@ -149,7 +149,7 @@ Public Class Form1
                 sw.WriteLine(My.Settings.TodayShiyouJikan.Hours)
                 sw.WriteLine(My.Settings.TodayShiyouJikan.Minutes)
                 sw.WriteLine(My.Settings.TodayShiyouJikan.Seconds)
-                sw.WriteLine(My.Settings.SouKidouJikan.Hours)
+                sw.WriteLine(Int(My.Settings.SouKidouJikan.TotalHours))
                 sw.WriteLine(My.Settings.SouKidouJikan.Minutes)
                 sw.WriteLine(My.Settings.SouKidouJikan.Seconds)
                 sw.Close()
@@ -183,7 +183,7 @@ Public Class Form1
                 sw.WriteLine(My.Settings.TodayShiyouJikanMixi.Hours)
                 sw.WriteLine(My.Settings.TodayShiyouJikanMixi.Minutes)
                 sw.WriteLine(My.Settings.TodayShiyouJikanMixi.Seconds)
-                sw.WriteLine(My.Settings.SouKidouJikanMixi.Hours)
+                sw.WriteLine(Int(My.Settings.SouKidouJikanMixi.TotalHours))
                 sw.WriteLine(My.Settings.SouKidouJikanMixi.Minutes)
                 sw.WriteLine(My.Settings.SouKidouJikanMixi.Seconds)
                 sw.Close()
@@ -264,7 +264,7 @@ Public Class Form1
                         '今日の起動時間のセット(My.Settings.TodayShiyouJikan)
                         My.Settings.TodayShiyouJikan = TimeSpan.Parse(sr.ReadLine & ":" & sr.ReadLine & ":" & sr.ReadLine)
                         '累計起動時間のセット(My.Settings.SouKidouJikan)
-                        My.Settings.SouKidouJikan = TimeSpan.Parse(sr.ReadLine & ":" & sr.ReadLine & ":" & sr.ReadLine)
+                        My.Settings.SouKidouJikan = New TimeSpan(sr.ReadLine, sr.ReadLine, sr.ReadLine)
 
                         sr.Close()
                     Else
@@ -289,6 +289,7 @@ Public Class Form1
 
                     My.Settings.TodayKaisuu = 0
                     My.Settings.TodayShiyouJikan = TimeSpan.Parse("00:00:00")
+                    TodayShiyouJikanIma = TimeSpan.Parse("00:00:00")
                 End If
 
                 ' This runs on every load, including each double-click switch back to this site,
@@ -309,7 +310,7 @@ Public Class Form1
 
                 Label6.Text = "今日の起動回数は" & My.Settings.TodayKaisuu.ToString & "回です。"
                 Label3.Text = "今までの起動回数は" & Kaisuu.ToString & "回です。"
-                Label4.Text = "今までの累計起動時間は" & My.Settings.SouKidouJikan.Hours & "時間" & My.Settings.SouKidouJikan.Minutes & "分" & My.Settings.SouKidouJikan.Seconds & "秒です。"
+                Label4.Text = "今までの累計起動時間は" & Int(My.Settings.SouKidouJikan.TotalHours) & "時間" & My.Settings.SouKidouJikan.Minutes & "分" & My.Settings.SouKidouJikan.Seconds & "秒です。"
 
                 BackColor = My.Settings.BCColorfacebook
 
@@ -334,7 +335,7 @@ Public Class Form1
                         '今日の起動時間のセット(My.Settings.TodayShiyouJikanMixi)
                         My.Settings.TodayShiyouJikanMixi = TimeSpan.Parse(sr.ReadLine & ":" & sr.ReadLine & ":" & sr.ReadLine)
                         '累計起動時間のセット(My.Settings.SouKidouJikanMixi)
-                        My.Settings.SouKidouJikanMixi = TimeSpan.Parse(sr.ReadLine & ":" & sr.ReadLine & ":" & sr.ReadLine)
+                        My.Settings.SouKidouJikanMixi = New TimeSpan(sr.ReadLine, sr.ReadLine, sr.ReadLine)
 
 
                         sr.Close()
@@ -358,6 +359,7 @@ Public Class Form1
 
                     My.Settings.TodayKaisuuMixi = 0
                     My.Settings.TodayShiyouJikanMixi = TimeSpan.Parse("00:00:00")
+                    TodayShiyouJikanIma_Mixi = TimeSpan.Parse("00:00:00")
                 End If
 
                 My.Settings.TodayKaisuuMixi = My.Settings.TodayKaisuuMixi + 1
@@ -374,7 +376,7 @@ Public Class Form1
 
                 Label6.Text = "今日の起動回数は" & My.Settings.TodayKaisuuMixi.ToString & "回です。"
                 Label3.Text = "今までの起動回数は" & Kaisuu_Mixi.ToString & "回です。"
-                Label4.Text = "今までの累計起動時間は" & My.Settings.SouKidouJikanMixi.Hours & "時間" & My.Settings.SouKidouJikanMixi.Minutes & "分" & My.Settings.SouKidouJikanMixi.Seconds & "秒です。"
+                Label4.Text = "今までの累計起動時間は" & Int(My.Settings.SouKidouJikanMixi.TotalHours) & "時間" & My.Settings.SouKidouJikanMixi.Minutes & "分" & My.Settings.SouKidouJikanMixi.Seconds & "秒です。"
 
                 BackColor = My.Settings.BCColormixi
 
@@ -445,7 +447,7 @@ Public Class Form1
 
         '今回の使用時間
         Label2.Text = "今回の使用時間は" & KK.Hours & "時間" & KK.Minutes & "分" & KK.Seconds & "秒です。"
-        Label4.Text = "今までの累計起動時間は" & Sokei_Kidou_Jikan.Hours & "時間" & Sokei_Kidou_Jikan.Minutes & "分" & Sokei_Kidou_Jikan.Seconds & "秒です。"
+        Label4.Text = "今までの累計起動時間は" & Int(Sokei_Kidou_Jikan.TotalHours) & "時間" & Sokei_Kidou_Jikan.Minutes & "分" & Sokei_Kidou_Jikan.Seconds & "秒です。"
         Label5.Text = "今日の使用時間は累計" & TodayAdd.Hours & "時間" & TodayAdd.Minutes & "分" & TodayAdd.Seconds & "秒です。"
 
     End Sub
@@ -589,9 +591,9 @@ Public Class Form1
     ''' Later clicks leave the selection alone, so the caret can be placed.
     ''' </summary>
     Private Sub TextBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.Click
-        TextBox1.Text = WebBrowser1.Url.ToString
-        TextBox1.ForeColor = Color.Black
         If TextboxForcus = False Then
+            TextBox1.Text = WebBrowser1.Url.ToString
+            TextBox1.ForeColor = Color.Black
             TextBox1.SelectAll()
         End If
         TextboxForcus = True
@@ -622,14 +624,14 @@ Public Class Form1
                     WebBrowser1.Navigate(TextBox1.Text)
                     'GoogleCharaSearch
                 Else
-                    Dim CharGet As String = System.Uri.EscapeUriString(TextBox1.Text)
+                    Dim CharGet As String = System.Uri.EscapeDataString(TextBox1.Text)
                     WebBrowser1.Navigate("http://www.google.co.jp/search?ie=UTF-8&q=" & CharGet)
                 End If
         End Select
     End Sub
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        WebBrowser1.Navigate(TextBox1.Text)
+        WebBrowser1.Navigate(TextBox1.Text.Replace("（文字入力でGoogle検索もできます。）", ""))
     End Sub
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged

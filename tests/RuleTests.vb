@@ -5,13 +5,17 @@ Public Class RuleTests
     <Fact()> _
     Public Sub LogFileIsReadBackWithCountsAndTimes()
         Directory.CreateDirectory(SettingFolder)
-        File.WriteAllLines(SettingFolder & "\mixiLog.txt", {"4", "0", "10", "20", "2", "3", "4"})
+        File.WriteAllLines(SettingFolder & "\mixiLog.txt", {"4", "0", "10", "20", "26", "3", "4"})
         My.Settings.TodayKaMixi = Today
         Start()
 
         Assert.Equal("今までの起動回数は5回です。", Form.Label3.Text)
-        Assert.Equal("今までの累計起動時間は2時間3分4秒です。", Form.Label4.Text)
+        Assert.Equal("今までの累計起動時間は26時間3分4秒です。", Form.Label4.Text)
         Assert.Equal("今日の使用時間は累計0時間10分20秒です。", Form.Label5.Text)
+        Raise(Form.Timer1, "OnTick", EventArgs.Empty)
+        Assert.Equal("今までの累計起動時間は26時間3分4秒です。", Form.Label4.Text)
+        Form.Close()
+        Assert.Equal("26", Log("mixiLog.txt")(4))
     End Sub
 
     <Fact()> _
@@ -70,15 +74,17 @@ Public Class RuleTests
         Assert.Equal("http://mixi.jp/" & HINT, Form.TextBox1.Text)
 
         Raise(Form.TextBox1, "OnClick", Mouse(MouseButtons.Left))
+        Form.TextBox1.Text = "mixi 日記"
         Form.TextBox1.Select(3, 0)
         Raise(Form.TextBox1, "OnClick", Mouse(MouseButtons.Left))
         Assert.Equal(0, Form.TextBox1.SelectionLength)
+        Assert.Equal("mixi 日記", Form.TextBox1.Text)
 
-        Form.TextBox1.Text = "mixi 日記"
         Raise(Form.TextBox1, "OnKeyDown", New KeyEventArgs(Keys.Enter))
         Assert.Equal("http://www.google.co.jp/search?ie=UTF-8&q=mixi%20%E6%97%A5%E8%A8%98", Form.WebBrowser1.Url.AbsoluteUri)
 
         Form.TextBox1.Text = "http://example.com/"
+        Raise(Form.TextBox1, "OnLostFocus", EventArgs.Empty)
         Form.Button1.PerformClick()
         Assert.Equal("http://example.com/", Form.WebBrowser1.Url.ToString)
     End Sub
