@@ -305,9 +305,6 @@ Public Class Form1
                 KidouDate = Now
                 Label1.Text = "今回の起動時刻は" & KidouDate.ToString("HH:mm:ss") & "です。"
 
-                Dim KK As New TimeSpan
-                KK = Now() - KidouDate
-
                 Label6.Text = "今日の起動回数は" & My.Settings.TodayKaisuu.ToString & "回です。"
                 Label3.Text = "今までの起動回数は" & Kaisuu.ToString & "回です。"
                 Label4.Text = "今までの累計起動時間は" & Int(My.Settings.SouKidouJikan.TotalHours) & "時間" & My.Settings.SouKidouJikan.Minutes & "分" & My.Settings.SouKidouJikan.Seconds & "秒です。"
@@ -371,9 +368,6 @@ Public Class Form1
                 KidouDate_Mixi = Now
                 Label1.Text = "今回の起動時刻は" & KidouDate_Mixi.ToString("HH:mm:ss") & "です。"
 
-                Dim KK_Mixi As New TimeSpan
-                KK_Mixi = Now() - KidouDate_Mixi
-
                 Label6.Text = "今日の起動回数は" & My.Settings.TodayKaisuuMixi.ToString & "回です。"
                 Label3.Text = "今までの起動回数は" & Kaisuu_Mixi.ToString & "回です。"
                 Label4.Text = "今までの累計起動時間は" & Int(My.Settings.SouKidouJikanMixi.TotalHours) & "時間" & My.Settings.SouKidouJikanMixi.Minutes & "分" & My.Settings.SouKidouJikanMixi.Seconds & "秒です。"
@@ -413,9 +407,6 @@ Public Class Form1
 
         '時間の追加（１秒間の時間）
         Dim KK As TimeSpan
-        Dim Oss As Integer
-        Dim Fun As Integer
-        Dim Syou As Integer
         Dim TodayAdd As TimeSpan
         '時間の追加(２つ目の処理: フォームを閉じる際に保存されるべきデータを取得)
 
@@ -426,9 +417,6 @@ Public Class Form1
             Case FBoMix.Facebook
 
                 KK = Now() - KidouDate
-                Oss = TodayShiyouJikanIma.Hours + KK.Hours
-                Fun = TodayShiyouJikanIma.Minutes + KK.Minutes
-                Syou = TodayShiyouJikanIma.Seconds + KK.Seconds
                 ' For example, a base of 0:50:00 plus 0:15:30 elapsed shows 1:05:30 as today's
                 ' time.
                 TodayAdd = TodayShiyouJikanIma + KK
@@ -438,9 +426,6 @@ Public Class Form1
 
             Case FBoMix.mixi
                 KK = Now() - KidouDate_Mixi
-                Oss = TodayShiyouJikanIma_Mixi.Hours + KK.Hours
-                Fun = TodayShiyouJikanIma_Mixi.Minutes + KK.Minutes
-                Syou = TodayShiyouJikanIma_Mixi.Seconds + KK.Seconds
                 TodayAdd = TodayShiyouJikanIma_Mixi + KK
                 Sokei_Kidou_Jikan = My.Settings.SouKidouJikanMixi + KK
         End Select
