@@ -25,8 +25,8 @@ Public Class Form1
 
     Dim TodayDay As Date
     Dim TodayDay_Mixi As Date
-    Dim TodayShiyouJikanIma As TimeSpan = TimeSpan.Parse("00:00:00")
-    Dim TodayShiyouJikanIma_Mixi As TimeSpan = TimeSpan.Parse("00:00:00")
+    Dim TodayShiyouJikanIma As TimeSpan = TimeSpan.Zero
+    Dim TodayShiyouJikanIma_Mixi As TimeSpan = TimeSpan.Zero
     Dim KidouDate As Date
     Dim KidouDate_Mixi As Date
 
@@ -288,8 +288,8 @@ Public Class Form1
                     '今日使用時間の数を０にする
 
                     My.Settings.TodayKaisuu = 0
-                    My.Settings.TodayShiyouJikan = TimeSpan.Parse("00:00:00")
-                    TodayShiyouJikanIma = TimeSpan.Parse("00:00:00")
+                    My.Settings.TodayShiyouJikan = TimeSpan.Zero
+                    TodayShiyouJikanIma = TimeSpan.Zero
                 End If
 
                 ' This runs on every load, including each double-click switch back to this site,
@@ -355,8 +355,8 @@ Public Class Form1
                     '今日使用時間の数を０にする
 
                     My.Settings.TodayKaisuuMixi = 0
-                    My.Settings.TodayShiyouJikanMixi = TimeSpan.Parse("00:00:00")
-                    TodayShiyouJikanIma_Mixi = TimeSpan.Parse("00:00:00")
+                    My.Settings.TodayShiyouJikanMixi = TimeSpan.Zero
+                    TodayShiyouJikanIma_Mixi = TimeSpan.Zero
                 End If
 
                 My.Settings.TodayKaisuuMixi = My.Settings.TodayKaisuuMixi + 1
